@@ -57,9 +57,9 @@ Public Class Ablage48 ' Keller & Ablage
   End Property
   Public ReadOnly Property XToCol(ByVal X As Integer) As Integer
     Get
-      XToCol = CInt(Int(X - XBasis))
+      XToCol = CInt(X - XBasis)
       ' Past half the columns, the gap width is removed before dividing by CWidth.
-      If XToCol > NrCols / 2 * CWidth Then XToCol = CInt(XToCol - NrEmpty * CWidth)
+      If XToCol > NrCols / 2 * CWidth Then XToCol = XToCol - NrEmpty * CWidth
       XToCol = CInt(Int(XToCol / CWidth))
     End Get
   End Property
