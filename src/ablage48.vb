@@ -8,7 +8,7 @@ Public Class Ablage48 ' Keller & Ablage
   Dim NrEmpty As Integer
   Dim Cards(7) As Card
   Dim XBasis, YBasis As Object
-  Dim XBreite, CWidth, i, j, FCount As Integer
+  Dim XBreite, CWidth, i, FCount As Integer
   Public Sub New(ByVal QCard As QCard32Pool, ByVal NrCols As Integer, ByVal CardWidth As Integer, ByVal Left As Integer, ByVal Top As Integer, Optional ByVal NrEmpty As Integer = 0)
     qc = QCard
     Me.NrCols = NrCols
